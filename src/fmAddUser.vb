@@ -1,0 +1,42 @@
+Public Class fmAddUser
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub bnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bnOk.Click
+        If Not txPass.Text.Equals(txConfirm.Text) Then
+            MsgBox("Password does not match.", MsgBoxStyle.OKOnly Or MsgBoxStyle.Critical)
+            Return
+        End If
+
+        Try
+            Dim conn As System.Data.OleDb.OleDbConnection
+            Dim cmd As System.Data.OleDb.OleDbCommand
+
+            conn = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Password=""""" & _
+            ";User ID=Admin;Data Source=Clients.mdb;Mode=ReadWrite")
+            conn.Open()
+            cmd = New System.Data.OleDb.OleDbCommand( _
+            "INSERT INTO [Clients] ([Login], [Password])" & _
+            " VALUES (?, ?)", conn)
+            cmd.Parameters.AddWithValue("Login", txLogin.Text)
+            cmd.Parameters.AddWithValue("Password", txPass.Text)
+            cmd.ExecuteNonQuery()
+            conn.Close()
+
+            MsgBox("New user created.", MsgBoxStyle.OKOnly Or MsgBoxStyle.Information)
+
+            Close()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OKOnly Or MsgBoxStyle.Critical, ex.Source)
+        End Try
+    End Sub
+
+    Private Sub bnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bnCancel.Click
+        Close()
+    End Sub
+
+End Class
