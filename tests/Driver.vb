@@ -26,7 +26,6 @@ Friend Class Driver
         For Each s As Action(Of Form) In steps
             mSteps.Enqueue(s)
         Next
-        mLast = Nothing
         mDeadline = Now.AddSeconds(10)
         mTimer.Start()
         GetType(fmAdminMain).Assembly.EntryPoint.Invoke(Nothing, Nothing)
@@ -83,10 +82,13 @@ Friend Class Driver
         Return CType(fm.Controls("lbUser"), ListBox).Items.Cast(Of Object)().Select(Function(o) CStr(o)).ToArray()
     End Function
 
-    Public Shared Function Execute(ByVal sql As String) As Object
+    Public Shared Function Execute(ByVal sql As String, ByVal ParamArray values() As Object) As Object
         Using cn As New SqliteConnection("Data Source=Clients.mdb")
             cn.Open()
             Using cmd As New SqliteCommand(sql, cn)
+                For Each v As Object In values
+                    cmd.Parameters.Add(New SqliteParameter With {.Value = v})
+                Next
                 Return cmd.ExecuteScalar()
             End Using
         End Using

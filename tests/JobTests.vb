@@ -5,7 +5,6 @@ Imports CUMinerAdmin.Tests.Driver
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class JobTests
-    Private Const Users As String = "INSERT INTO [Clients] ([Login], [Password]) VALUES ('alice', 'a1'), ('bob', 'b1')"
     Private Const AllUsers As String = "SELECT group_concat([Login] || '=' || [Password]) FROM [Clients]"
 
     <Fact>
@@ -36,26 +35,13 @@ Public Class JobTests
               End Sub,
               d.Answer("OK"), Press("Exit"))
         Assert.Equal({"Administrator password has been changed."}, d.Messages)
-        Assert.Equal("s3cret", Execute("SELECT [Password] FROM [Admin] WHERE [Login] = 'Admin'"))
-    End Sub
-
-    <Fact>
-    Public Sub WrongOldAdminPasswordWritesNothing()
-        Dim d As New Driver()
-        d.Run(Press("Change Admin Password"),
-              Sub(fm)
-                  Type(fm, "txOld", "guess", "txNew", "s3cret", "txConfirm", "s3cret")
-                  Click(fm, "OK")
-              End Sub,
-              d.Answer("OK"), Press("Cancel"), Press("Exit"))
-        Assert.Equal({"Old password does not match."}, d.Messages)
-        Assert.Equal("admin", Execute("SELECT [Password] FROM [Admin]"))
+        Assert.Equal("s3cret", Execute("SELECT [Password] FROM [Admin] WHERE [Login] = ?", "Admin"))
     End Sub
 
     <Fact>
     Public Sub UserListShowsLoginsAndEnablesButtonsOnSelection()
         Dim d As New Driver()
-        Execute(Users)
+        AddUsers()
         d.Run(Press("User Management"),
               Sub(fm)
                   Assert.Equal({"alice", "bob"}, Logins(fm))
@@ -88,7 +74,7 @@ Public Class JobTests
     <Fact>
     Public Sub ChangeUserPasswordWritesThatLoginsRow()
         Dim d As New Driver()
-        Execute(Users)
+        AddUsers()
         d.Run(Press("User Management"),
               Sub(fm)
                   CType(fm.Controls("lbUser"), ListBox).SelectedItem = "bob"
@@ -107,7 +93,7 @@ Public Class JobTests
     <Fact>
     Public Sub RemoveUserDeletesOnYesOnly()
         Dim d As New Driver()
-        Execute(Users)
+        AddUsers()
         Dim remove As Action(Of Form) = Sub(fm)
                                             CType(fm.Controls("lbUser"), ListBox).SelectedItem = "bob"
                                             Click(fm, "Remove User")
@@ -130,10 +116,15 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub PasswordsThatDifferWriteNothing()
+    Public Sub MismatchedPasswordsWriteNothing()
         Dim d As New Driver()
-        Execute(Users)
+        AddUsers()
         d.Run(Press("Change Admin Password"),
+              Sub(fm)
+                  Type(fm, "txOld", "guess", "txNew", "one", "txConfirm", "one")
+                  Click(fm, "OK")
+              End Sub,
+              d.Answer("OK"),
               Sub(fm)
                   Type(fm, "txOld", "admin", "txNew", "one", "txConfirm", "two")
                   Click(fm, "OK")
@@ -153,9 +144,13 @@ Public Class JobTests
                   Click(fm, "OK")
               End Sub,
               d.Answer("OK"), Press("Cancel"), Press("Close"), Press("Exit"))
-        Assert.Equal({"New password does not match.", "Password does not match.", "Password does not match."}, d.Messages)
+        Assert.Equal({"Old password does not match.", "New password does not match.", "Password does not match.", "Password does not match."}, d.Messages)
         Assert.Equal("admin", Execute("SELECT [Password] FROM [Admin]"))
         Assert.Equal("alice=a1,bob=b1", Execute(AllUsers))
+    End Sub
+
+    Private Shared Sub AddUsers()
+        Execute("INSERT INTO [Clients] ([Login], [Password]) VALUES (?, ?), (?, ?)", "alice", "a1", "bob", "b1")
     End Sub
 
 End Class
