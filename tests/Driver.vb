@@ -68,6 +68,14 @@ Friend Class Driver
         Return Sub(fm) Click(fm, text)
     End Function
 
+    ' Selects the login in the user list, then presses the button.
+    Public Shared Function SelectAndPress(ByVal login As String, ByVal text As String) As Action(Of Form)
+        Return Sub(fm)
+                   CType(fm.Controls("lbUser"), ListBox).SelectedItem = login
+                   Click(fm, text)
+               End Sub
+    End Function
+
     Public Shared Sub Click(ByVal fm As Form, ByVal text As String)
         CType(fm.Controls.Cast(Of Control)().First(Function(c) TypeOf c Is Button AndAlso c.Text = text), Button).PerformClick()
     End Sub

@@ -76,10 +76,7 @@ Public Class JobTests
         Dim d As New Driver()
         AddUsers()
         d.Run(Press("User Management"),
-              Sub(fm)
-                  CType(fm.Controls("lbUser"), ListBox).SelectedItem = "bob"
-                  Click(fm, "Change Password")
-              End Sub,
+              SelectAndPress("bob", "Change Password"),
               Sub(fm)
                   Assert.Equal("Change Password for User bob", fm.Text)
                   Type(fm, "txPass", "b2", "txConfirm", "b2")
@@ -94,10 +91,7 @@ Public Class JobTests
     Public Sub RemoveUserDeletesOnYesOnly()
         Dim d As New Driver()
         AddUsers()
-        Dim remove As Action(Of Form) = Sub(fm)
-                                            CType(fm.Controls("lbUser"), ListBox).SelectedItem = "bob"
-                                            Click(fm, "Remove User")
-                                        End Sub
+        Dim remove As Action(Of Form) = SelectAndPress("bob", "Remove User")
         Dim unchanged As New List(Of String)
         d.Run(Press("User Management"), remove, d.Answer("No"),
               Sub(fm)
@@ -135,10 +129,7 @@ Public Class JobTests
                   Click(fm, "OK")
               End Sub,
               d.Answer("OK"), Press("Cancel"),
-              Sub(fm)
-                  CType(fm.Controls("lbUser"), ListBox).SelectedItem = "bob"
-                  Click(fm, "Change Password")
-              End Sub,
+              SelectAndPress("bob", "Change Password"),
               Sub(fm)
                   Type(fm, "txPass", "one", "txConfirm", "two")
                   Click(fm, "OK")
