@@ -12,8 +12,8 @@ Public Class fmAddUser
             Return
         End If
 
+        Dim conn As System.Data.OleDb.OleDbConnection
         Try
-            Dim conn As System.Data.OleDb.OleDbConnection
             Dim cmd As System.Data.OleDb.OleDbCommand
 
             conn = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Password=""""" & _
@@ -32,6 +32,8 @@ Public Class fmAddUser
             Close()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OKOnly Or MsgBoxStyle.Critical, ex.Source)
+        Finally
+            If conn IsNot Nothing Then conn.Dispose()
         End Try
     End Sub
 

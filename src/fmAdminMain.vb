@@ -18,11 +18,13 @@ Public Class fmAdminMain
     Private Sub bnChgPwd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bnChgPwd.Click
         Dim chgPwd As New fmChgPwd
         chgPwd.ShowDialog(Me)
+        chgPwd.Dispose()
     End Sub
 
     Private Sub bnUser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bnUser.Click
         Dim usrMgmt As New fmUsrMgmt
         usrMgmt.ShowDialog(Me)
+        usrMgmt.Dispose()
     End Sub
 
     Private Sub bnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bnExit.Click

@@ -25,8 +25,8 @@ Public Class fmChgPwd
 
     Private Sub fmChgPwd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Connect to Clients.mdb and obtain Administrator's current password
+        Dim adoConn As New OleDb.OleDbConnection(AdminTool.strConn)
         Try
-            Dim adoConn As New OleDb.OleDbConnection(AdminTool.strConn)
             adoConn.Open()
 
             Dim adoAdd As New OleDb.OleDbDataAdapter("Select * From [Admin]", adoConn)
@@ -40,19 +40,21 @@ Public Class fmChgPwd
             adoConn.Close()
         Catch excp As Exception
             MsgBox(excp.Message, MsgBoxStyle.Critical, excp.Source)
+        Finally
+            adoConn.Dispose()
         End Try
     End Sub
 
     Private Sub bnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bnOk.Click
         ' Check whether old password is correct
-        If (Not OldPass.Equals(txOld.Text)) Then
+        If (Not txOld.Text.Equals(OldPass)) Then
             MsgBox("Old password does not match.", MsgBoxStyle.Critical)
         Else
             If (Not txNew.Text.Equals(txConfirm.Text)) Then
                 MsgBox("New password does not match.", MsgBoxStyle.Critical)
             Else
+                Dim adoConn As New OleDb.OleDbConnection(AdminTool.strConn)
                 Try
-                    Dim adoConn As New OleDb.OleDbConnection(AdminTool.strConn)
                     adoConn.Open()
 
                     Dim adoCmd As New OleDb.OleDbCommand("UPDATE [Admin] SET [Password] = ?" & _
@@ -66,6 +68,8 @@ Public Class fmChgPwd
                     Me.Close()
                 Catch excp As Exception
                     MsgBox(excp.Message, MsgBoxStyle.Critical, excp.Source)
+                Finally
+                    adoConn.Dispose()
                 End Try
             End If
         End If

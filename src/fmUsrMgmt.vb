@@ -70,6 +70,8 @@ Public Class fmUsrMgmt
         Catch ex As Exception
             ' Errors pass to the caller, which reports them in a message box.
             Throw ex
+        Finally
+            If cn IsNot Nothing Then cn.Dispose()
         End Try
     End Sub
 
@@ -78,6 +80,7 @@ Public Class fmUsrMgmt
         ' ShowDialog blocks until the add form closes, so the reload below includes any new
         ' user.
         fm.ShowDialog(Me)
+        fm.Dispose()
         Try
             Call PopulateListBox()
             Call UpdateListBox()
@@ -133,12 +136,15 @@ Public Class fmUsrMgmt
             Call UpdateListBox()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ex.Source)
+        Finally
+            If cn IsNot Nothing Then cn.Dispose()
         End Try
     End Sub
 
     Private Sub bnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bnEdit.Click
         Dim fm As New fmChgUsrPwd(CStr(lbUser.SelectedItem))
         fm.ShowDialog(Me)
+        fm.Dispose()
         Call UpdateListBox()
     End Sub
 

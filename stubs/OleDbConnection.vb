@@ -20,6 +20,10 @@ Namespace Global.System.Data.OleDb
         Public Sub Close()
             Connection.Close()
         End Sub
+
+        Public Sub Dispose()
+            Connection.Dispose()
+        End Sub
     End Class
 
 End Namespace
