@@ -29,13 +29,13 @@ Public Class fmChgPwd
         Try
             adoConn.Open()
 
-            Dim adoAdd As New OleDb.OleDbDataAdapter("Select * From [Admin]", adoConn)
+            Dim adoAdapter As New OleDb.OleDbDataAdapter("Select * From [Admin]", adoConn)
 
-            Dim adoDs2 As New DataSet("Admin")
-            adoAdd.FillSchema(adoDs2, SchemaType.Source, "Admin")
-            adoAdd.Fill(adoDs2, "Admin")
+            Dim adoDs As New DataSet("Admin")
+            adoAdapter.FillSchema(adoDs, SchemaType.Source, "Admin")
+            adoAdapter.Fill(adoDs, "Admin")
 
-            OldPass = CStr(adoDs2.Tables("Admin").Rows(0).Item("Password"))
+            OldPass = CStr(adoDs.Tables("Admin").Rows(0).Item("Password"))
 
             adoConn.Close()
         Catch excp As Exception
