@@ -42,7 +42,6 @@ Public Class fmUsrMgmt
         Dim da As OleDbDataAdapter
         Dim ds As DataSet
         Dim iCounter As Integer
-        Dim dr As DataRow
 
         Try
             ' The relative data source resolves against the process working directory.
