@@ -1,4 +1,4 @@
-Imports System.Data.Oledb
+Imports System.Data.OleDb
 
 Module CUMinerAdmin
     ' Test DB connectivity
